@@ -45,7 +45,7 @@ Module tabStartupSwitches
     ''' </summary>
     Public Sub DisableItemsTab3()
         'Disable buttons for switches that dont work on that specific Outlook version.
-        If Version = "15.0" Or Version = "16.0" Then
+        If OutlookTools.Version = "15.0" Or OutlookTools.Version = "16.0" Then
             '2013 The below switches are not supported in this version
             Form1.RadioButton105.Visible = False
             Form1.RadioButton106.Visible = False
@@ -54,7 +54,7 @@ Module tabStartupSwitches
             Form1.RadioButton204.Visible = False
             Form1.RadioButton205.Visible = False
             Form1.RadioButton209.Visible = False
-        ElseIf Version = "14.0" Then
+        ElseIf OutlookTools.Version = "14.0" Then
             '2010 The below switches are not supported in this version
             Form1.RadioButton105.Visible = False
             Form1.RadioButton106.Visible = False
@@ -62,7 +62,7 @@ Module tabStartupSwitches
             Form1.RadioButton115.Visible = False
             Form1.RadioButton205.Visible = False
             Form1.RadioButton209.Visible = False
-        ElseIf Version = "12.0" Then
+        ElseIf OutlookTools.Version = "12.0" Then
             '2007
             Form1.RadioButton119.Visible = False
             Form1.RadioButton120.Visible = False

@@ -3,7 +3,7 @@ Imports System.Environment
 
 Module tabGeneral
     Public Sub VersionInfo()
-        Form1.Label39.Text = Version
+        Form1.Label39.Text = OutlookTools.Version
     End Sub
     Public Sub Ico2Bmp()
         Try
@@ -49,7 +49,7 @@ Module tabGeneral
     Public Sub OpenScanost()
         Try
             'Only recognized for Outlook 2007 to 2016.
-            Select Case Version
+            Select Case OutlookTools.Version
                 Case "14.0", "15.0", "16.0" 'Office 2010, 2013 and 2016
                     MsgBox("Outlook 2010 and later no longer have this feature. You can use scanpst.exe for ost-files as " &
                            "well or rebuild your cache by renaming your ost-file to .old when Outlook is closed.",

@@ -6,11 +6,11 @@ Module tabMRU
         ' Every other version uses Office\<Version>\Outlook\Profiles.
         Dim OutlookRegistryPath As String
         'Sets the path for the profile list registry key per Outlook version
-        If Version = "12.0" Or Version = "14.0" Then
+        If OutlookTools.Version = "12.0" Or OutlookTools.Version = "14.0" Then
             OutlookRegistryPath = "Software\Microsoft\Windows NT\CurrentVersion\Windows " &
                 "Messaging Subsystem\Profiles"
         Else
-            OutlookRegistryPath = "Software\Microsoft\Office\" & Version & "\Outlook\Profiles"
+            OutlookRegistryPath = "Software\Microsoft\Office\" & OutlookTools.Version & "\Outlook\Profiles"
         End If
 
         'Reads the profile list from the registry.
@@ -31,9 +31,9 @@ Module tabMRU
                     ' Each version fills its own combobox: 12.0 uses ComboBox1, 14.0 uses
                     ' ComboBox2 and all others use ComboBox3. MRUButtons reads the profile name
                     ' from the same combobox, so both mappings must change together.
-                    If Version = "12.0" Then
+                    If OutlookTools.Version = "12.0" Then
                         Form1.ComboBox1.Items.Add(ProfileNames(substCount))
-                    ElseIf Version = "14.0" Then
+                    ElseIf OutlookTools.Version = "14.0" Then
                         Form1.ComboBox2.Items.Add(ProfileNames(substCount))
                     Else
                         Form1.ComboBox3.Items.Add(ProfileNames(substCount))
@@ -42,10 +42,10 @@ Module tabMRU
                 ' If DefaultProfile is absent, GetValue returns Nothing.
                 Dim DefaultProfile As String = OutlookRegistryKey.GetValue("DefaultProfile")
                 'Sets the default profile by reading in from the registry
-                If Version = "12.0" Then
+                If OutlookTools.Version = "12.0" Then
                     Form1.ComboBox1.SelectedItem = DefaultProfile
                     Form1.ComboBox1.Enabled = True
-                ElseIf Version = "14.0" Then
+                ElseIf OutlookTools.Version = "14.0" Then
                     Form1.ComboBox2.SelectedItem = DefaultProfile
                     Form1.ComboBox2.Enabled = True
                 Else
@@ -64,12 +64,12 @@ Module tabMRU
     ''' </summary>
     Public Sub MRUButtons(UsedButtonName As String)
         'Determines primary key per profile
-        Dim OutlookRegistryPath As String = "Software\Microsoft\Office\" & Version & "\Outlook\"
+        Dim OutlookRegistryPath As String = "Software\Microsoft\Office\" & OutlookTools.Version & "\Outlook\"
         Dim MRUKey As String
         Dim MRUValueName As String = ""
         ' The profile name comes from the version's combobox, so a profile has to be selected
         ' before the profile-specific buttons build a useful path.
-        If Version = "12.0" Then
+        If OutlookTools.Version = "12.0" Then
             'Profile Path 2007
             MRUKey = "Software\Microsoft\Windows NT\CurrentVersion\Windows Messaging" &
             " Subsystem\Profiles\" & Form1.ComboBox1.SelectedItem & "\0a0d020000000000c000000000000046"
@@ -105,7 +105,7 @@ Module tabMRU
                     MRUKey = OutlookRegistryPath & "Office Finder"
                     MRUValueName = "MRU 3"
             End Select
-        ElseIf Version = "14.0" Then
+        ElseIf OutlookTools.Version = "14.0" Then
             'Profile Path 2010
             MRUKey = "Software\Microsoft\Windows NT\CurrentVersion\Windows Messaging" &
             " Subsystem\Profiles\" & Form1.ComboBox2.SelectedItem & "\0a0d020000000000c000000000000046"
@@ -139,7 +139,7 @@ Module tabMRU
             End Select
         Else
             'Profile Path 2013+
-            MRUKey = "Software\Microsoft\Office\" & Version & "\Outlook\Profiles\" & Form1.ComboBox3.SelectedItem & "\0a0d020000000000c000000000000046"
+            MRUKey = "Software\Microsoft\Office\" & OutlookTools.Version & "\Outlook\Profiles\" & Form1.ComboBox3.SelectedItem & "\0a0d020000000000c000000000000046"
 
             'Sets the value to delete per button
             Select Case UsedButtonName

@@ -8,7 +8,7 @@ Module tabNewMailAlertLegacy
     ''' </summary>
     Public Sub SetTimeOnValue()
         Dim TimeOnKeyPath As String
-        TimeOnKeyPath = "HKEY_CURRENT_USER\Software\Microsoft\Office\" + Version + "\Common\DesktopAlerts"
+        TimeOnKeyPath = "HKEY_CURRENT_USER\Software\Microsoft\Office\" + OutlookTools.Version + "\Common\DesktopAlerts"
 
         Dim TimeOnValueName As String
         TimeOnValueName = "TimeOn"
@@ -81,7 +81,7 @@ Module tabNewMailAlertLegacy
         Try
             'Definition of registry paths
             Dim TimeOnKeyPath As String
-            TimeOnKeyPath = "Software\Microsoft\Office\" + Version + "\Common\DesktopAlerts"
+            TimeOnKeyPath = "Software\Microsoft\Office\" + OutlookTools.Version + "\Common\DesktopAlerts"
 
             'definition of value names
             Dim TimeOnValueName As String
@@ -165,7 +165,7 @@ Module tabNewMailAlertLegacy
         ' + 5 = 205.
         Dim temp As Integer = Int(CStr(2.5 * (100 - Form1.TrackBar1.Value) + 5))
         Try
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Office\" + Version + "\Common\DesktopAlerts", "Opacity", temp)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Office\" + OutlookTools.Version + "\Common\DesktopAlerts", "Opacity", temp)
         Catch ex As Exception
             MsgBox("Error: Could not save settings.", MsgBoxStyle.Critical, "Save settings")
         End Try
@@ -178,7 +178,7 @@ Module tabNewMailAlertLegacy
         Try
             'Definition of registry paths
             Dim OpacityKeyPath As String
-            OpacityKeyPath = "Software\Microsoft\Office\" + Version + "\Common\DesktopAlerts"
+            OpacityKeyPath = "Software\Microsoft\Office\" + OutlookTools.Version + "\Common\DesktopAlerts"
 
             'definition of value names
 
