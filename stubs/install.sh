@@ -6,7 +6,9 @@
 set -e
 here=$(cd "$(dirname "$0")" && pwd)
 mkdir -p "$1" && tree=$(cd "$1" && pwd)
-for p in Outlook Install; do dotnet build -nologo -v q -c Release "$here/$p" -o "$tree/.build/$p" >/dev/null; done
+# The build keeps the user's own dotnet and NuGet folders; only the registry goes where HOME points.
+home=$(getent passwd "$(id -un)" | cut -d: -f6)
+for p in Outlook Install; do HOME=$home dotnet build -nologo -v q -c Release "$here/$p" -o "$tree/.build/$p" >/dev/null; done
 office="$tree/Program Files/Microsoft Office/root"
 mkdir -p "$office/Office16" "$office/Client" "$tree/Windows/system32" "$tree/SecureTemp/attachments"
 for exe in "$office/Office16/outlook.exe" "$office/Office16/scanpst.exe" "$office/Office16/mlcfg32.cpl" \
