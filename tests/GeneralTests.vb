@@ -10,6 +10,7 @@ Public Class GeneralTests
         Assert.StartsWith("16.0.", form.Label40.Text)
         Assert.Equal("Office 365 / Click-to-Run based installation", form.Label42.Text)
         Assert.Equal("64-bit (x64)", form.Label43.Text)
+        Assert.NotNull(form.PicIcon.Image)
         Assert.NotSame(form.PicIcon.ErrorImage, form.PicIcon.Image)
     End Sub
 
