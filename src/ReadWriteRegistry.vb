@@ -84,9 +84,8 @@ Module ReadWriteRegistry
                 regkey = "HKEY_CURRENT_USER\Software\Microsoft\Office\" & Version & "\Outlook\Options\Mail"
             Case "Send Pictures With Document"
                 regkey = "HKEY_CURRENT_USER\Software\Microsoft\Office\" & Version & "\Outlook\Options\Mail"
-            Case "001f6000"
             ' Unlike the other paths, this one has no version segment.
-            Case "UserInitials", "UserName"
+            Case "001f6000", "UserInitials", "UserName"
                 regkey = "HKEY_CURRENT_USER\Software\Microsoft\Office\Common\UserInfo"
         End Select
         Return regkey

@@ -58,11 +58,14 @@ Module tabBlockedAttachments
                 If MsgBox("Level1Add registry key detected. File types added to Level1Add cannot be unblocked individually." & vbNewLine & vbNewLine _
                           & "The following file types are currently blocked by Level1Add;" & vbNewLine & level2 & vbNewLine & vbNewLine _
                           & "Do you want to remove this key to unblock these file types?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Level1Add key detected") = MsgBoxResult.Yes Then
-                    Dim regkey As RegistryKey
-                    regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Office\" & OutlookTools.Version & "\Outlook\Security", True)
-                    ' Deleting the whole value unblocks every type it listed at once. A failure
-                    ' here is swallowed by the same Catch.
-                    regkey.DeleteValue("Level1Add")
+                    Try
+                        Using regkey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Office\" & OutlookTools.Version & "\Outlook\Security", True)
+                            ' Deleting the whole value unblocks every type it listed at once.
+                            regkey.DeleteValue("Level1Add")
+                        End Using
+                    Catch ex As Exception
+                        MsgBox("Error: Could not remove the Level1Add key.", MsgBoxStyle.Critical, "Level1Add key detected")
+                    End Try
                 End If
             End If
         Catch ex As Exception

@@ -8,10 +8,11 @@ Module tabFolderPaths
         Dim folderlocaloffice As String = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Microsoft\"
         Dim FoldersRegistry As String = RegistryLocations("FolderNamesRegistry")
         ' These values are folder names relative to the roaming Microsoft folder, not full paths.
-        Dim foldersignatures As String = My.Computer.Registry.GetValue(FoldersRegistry, "Signatures", False)
-        Dim folderstationery As String = My.Computer.Registry.GetValue(FoldersRegistry, "Stationery", False)
-        Dim foldertemplates As String = My.Computer.Registry.GetValue(FoldersRegistry, "Templates", False)
-        Dim foldersecuretemp As String = My.Computer.Registry.GetValue(RegistryLocations("OutlookSecureTempFolder"), "OutlookSecureTempFolder", False)
+        ' A missing value gives the default folder name, which is the value's own name.
+        Dim foldersignatures As String = My.Computer.Registry.GetValue(FoldersRegistry, "Signatures", "Signatures")
+        Dim folderstationery As String = My.Computer.Registry.GetValue(FoldersRegistry, "Stationery", "Stationery")
+        Dim foldertemplates As String = My.Computer.Registry.GetValue(FoldersRegistry, "Templates", "Templates")
+        Dim foldersecuretemp As String = My.Computer.Registry.GetValue(RegistryLocations("OutlookSecureTempFolder"), "OutlookSecureTempFolder", "")
         Form1.txtFolderOutlook.Text = OutlookTools.DetermineOutlookPath()
         Form1.txtFolderRoaming.Text = folderroamoffice & "Outlook\"
         Form1.txtFolderLocal.Text = folderlocaloffice & "Outlook\"
@@ -19,7 +20,7 @@ Module tabFolderPaths
         Form1.txtFolderSignatures.Text = folderroamoffice & foldersignatures & "\"
         Form1.txtFolderStationery.Text = folderroamoffice & folderstationery & "\"
         Form1.txtFolderTemplates.Text = folderroamoffice & foldertemplates & "\"
-        ' An empty value gets a placeholder text instead of an empty path.
+        ' An empty or missing value gets a placeholder text instead of an empty path.
         If foldersecuretemp = "" Then
             Form1.txtFolderSecureTemp.Text = "No location appears to have been set yet."
         Else
@@ -44,13 +45,12 @@ Module tabFolderPaths
             Dim msgboxtitle As String = "Delete files?"
             msgboxitems = MsgBoxStyle.OkCancel +
                 MsgBoxStyle.Critical +
-                MsgBoxStyle.Question +
                 MsgBoxStyle.DefaultButton2
 
             If MsgBox(msgboxoutput, msgboxitems, msgboxtitle) = MsgBoxResult.Ok Then
                 ' The folder path is read from the registry again at this point rather than taken
                 ' from the text box.
-                FilesAndFolders.RecursiveDeleteDirectory(My.Computer.Registry.GetValue(RegistryLocations("OutlookSecureTempFolder"), "OutlookSecureTempFolder", False), True, True)
+                FilesAndFolders.RecursiveDeleteDirectory(My.Computer.Registry.GetValue(RegistryLocations("OutlookSecureTempFolder"), "OutlookSecureTempFolder", ""), True, True)
             End If
         Catch ex As Exception
             MsgBox("Error: Could not delete all files. Makes sure you don't have any files open.", 16, "Empty SecureTempFolder")

@@ -53,6 +53,7 @@ Module tabMRU
                     Form1.ComboBox3.Enabled = True
                 End If
             End If
+            OutlookRegistryKey.Close()
         Catch ex As Exception
             ProfilesError()
         End Try
@@ -181,7 +182,9 @@ Module tabMRU
             ' The key is opened writable because DeleteValue needs write access. A missing key
             ' (Nothing) and a missing value both throw and end up in this catch. That is why the
             ' message suggests the list is already cleared.
-            Registry.CurrentUser.OpenSubKey(MRUKey, True).DeleteValue(MRUValueName)
+            Using MRURegistryKey As RegistryKey = Registry.CurrentUser.OpenSubKey(MRUKey, True)
+                MRURegistryKey.DeleteValue(MRUValueName)
+            End Using
         Catch ex As Exception
             MsgBox("Error: Could not clear the MRU. Most likely it already has been cleared", MsgBoxStyle.Critical, "Clear MRU")
         End Try

@@ -94,6 +94,7 @@ Module tabNewMailAlertLegacy
             ' A DWORD above 2147483647 comes back negative, so adding 2^32 restores the unsigned
             ' value.
             Dim TimeOnValueKind As RegistryValueKind = CInt(TimeOnSubKey.GetValue(TimeOnValueName).ToString())
+            TimeOnSubKey.Close()
             If CInt(TimeOnValueKind) < 0 Then
                 Form1.nudNMARegsetting.Value = CInt(TimeOnValueKind) + 4294967296
             Else
@@ -190,6 +191,7 @@ Module tabNewMailAlertLegacy
             OpacitySubKey = Registry.CurrentUser.OpenSubKey(OpacityKeyPath)
 
             Dim OpacityValueKind As RegistryValueKind = CInt(OpacitySubKey.GetValue(OpacityValueName).ToString())
+            OpacitySubKey.Close()
             If CInt(OpacityValueKind) < 0 Then
                 temp = CInt(OpacityValueKind) + 4294967296
             Else

@@ -67,6 +67,8 @@ Public Class SettingsTests
         Assert.Null(RegistryLocations("Unknown"))
         SetRegBinary("PONT_STRING", "ab")
         Assert.Equal("ab", ReadRegBinary("PONT_STRING"))
+        SetRegBinary("001f6000", "JD")
+        Assert.Equal("JD", ReadRegBinary("001f6000"))
         SetRegDWord("MinToTray", 1)
         Assert.Equal(1, CInt(ReadRegDWord("MinToTray")))
         Assert.Equal(If(Environment.Is64BitOperatingSystem, "Wow6432Node", ""), regkey32vs64())
