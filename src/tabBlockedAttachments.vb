@@ -94,9 +94,9 @@ Module tabBlockedAttachments
             ' The whole Level1Remove value is replaced. With nothing checked, this writes an empty
             ' list, which unblocks nothing.
             ReadWriteRegistry.SetRegString("Level1Remove", blockedonly)
-            MsgBox(messageboxmessage, 64, "Unblock Attachments")
+            MsgBox(messageboxmessage, MsgBoxStyle.Information, "Unblock Attachments")
         Catch ex As Exception
-            MsgBox("Error: Could not save settings.", 16, "Save settings")
+            MsgBox("Error: Could not save settings.", MsgBoxStyle.Critical, "Save settings")
         End Try
         Form1.Button20.Enabled = False
     End Sub

@@ -34,7 +34,7 @@ Module tabFolderPaths
             ' txtFolderOutlook with a path that ends in a separator.
             proc = Shell("explorer /select," & Form1.txtFolderOutlook.Text & "outlook.exe", AppWinStyle.NormalFocus)
         Catch ex As Exception
-            MsgBox("Error: Could not open the Outlook installation folder.", 16, "Open Outlook installation folder")
+            MsgBox("Error: Could not open the Outlook installation folder.", MsgBoxStyle.Critical, "Open Outlook installation folder")
         End Try
     End Sub
     Public Sub EmptySecureTempFolder()
@@ -53,7 +53,7 @@ Module tabFolderPaths
                 FilesAndFolders.RecursiveDeleteDirectory(My.Computer.Registry.GetValue(RegistryLocations("OutlookSecureTempFolder"), "OutlookSecureTempFolder", ""), True, True)
             End If
         Catch ex As Exception
-            MsgBox("Error: Could not delete all files. Makes sure you don't have any files open.", 16, "Empty SecureTempFolder")
+            MsgBox("Error: Could not delete all files. Makes sure you don't have any files open.", MsgBoxStyle.Critical, "Empty SecureTempFolder")
         End Try
     End Sub
 End Module
