@@ -24,7 +24,7 @@ Module ReadWriteRegistry
         Return regvalue
     End Function
     Public Function ReadRegDWord(keyname As String)
-        Dim regvalue As RegistryValueKind = CType(My.Computer.Registry.GetValue(RegistryLocations(keyname), keyname, 0), RegistryValueKind)
+        Dim regvalue As Integer = My.Computer.Registry.GetValue(RegistryLocations(keyname), keyname, 0)
         Return regvalue
     End Function
     Public Sub SetRegBinary(keyname As String, stringvalue As String)

@@ -93,12 +93,12 @@ Module tabNewMailAlertLegacy
 
             ' A DWORD above 2147483647 comes back negative, so adding 2^32 restores the unsigned
             ' value.
-            Dim TimeOnValueKind As RegistryValueKind = CInt(TimeOnSubKey.GetValue(TimeOnValueName).ToString())
+            Dim TimeOnValue As Integer = CInt(TimeOnSubKey.GetValue(TimeOnValueName).ToString())
             TimeOnSubKey.Close()
-            If CInt(TimeOnValueKind) < 0 Then
-                Form1.nudNMARegsetting.Value = CInt(TimeOnValueKind) + 4294967296
+            If TimeOnValue < 0 Then
+                Form1.nudNMARegsetting.Value = TimeOnValue + 4294967296
             Else
-                Form1.nudNMARegsetting.Value = CInt(TimeOnValueKind)
+                Form1.nudNMARegsetting.Value = TimeOnValue
             End If
         Catch ex As Exception 'registry value not there. put to default value
             ' A missing key makes OpenSubKey return Nothing, and the following call throws. 4000
@@ -190,12 +190,12 @@ Module tabNewMailAlertLegacy
             Dim OpacitySubKey As RegistryKey
             OpacitySubKey = Registry.CurrentUser.OpenSubKey(OpacityKeyPath)
 
-            Dim OpacityValueKind As RegistryValueKind = CInt(OpacitySubKey.GetValue(OpacityValueName).ToString())
+            Dim OpacityValue As Integer = CInt(OpacitySubKey.GetValue(OpacityValueName).ToString())
             OpacitySubKey.Close()
-            If CInt(OpacityValueKind) < 0 Then
-                temp = CInt(OpacityValueKind) + 4294967296
+            If OpacityValue < 0 Then
+                temp = OpacityValue + 4294967296
             Else
-                temp = CInt(OpacityValueKind)
+                temp = OpacityValue
             End If
         Catch ex As Exception
         End Try
