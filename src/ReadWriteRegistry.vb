@@ -38,8 +38,8 @@ Module ReadWriteRegistry
         Dim mybytearray As Byte() = New UTF8Encoding().GetBytes(MSWordInput)
         mybytearray = Encoding.Convert(Encoding.ASCII, Encoding.Unicode, mybytearray)
         Dim i As Integer = mybytearray.GetLength(0)
-        mybytearray(i - 1) = CType("00", Byte)
-        mybytearray(i - 2) = CType("00", Byte)
+        mybytearray(i - 1) = 0
+        mybytearray(i - 2) = 0
 
         My.Computer.Registry.SetValue(RegistryLocations(keyname), keyname, mybytearray, RegistryValueKind.Binary)
     End Sub

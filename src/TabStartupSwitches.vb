@@ -20,7 +20,7 @@ Module tabStartupSwitches
     End Sub
 
     Public Sub StartOutlookCommandLine(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim runStr As Object = DetermineOutlookPath() & "outlook.exe"
+        Dim runStr As String = DetermineOutlookPath() & "outlook.exe"
         If Form1.RadioButton101.Checked Then
             'No switch is used so just start Outlook
             Try

@@ -28,11 +28,10 @@ Module tabFolderPaths
         End If
     End Sub
     Public Sub OpenOutlookFolder()
-        Dim proc As Integer
         Try
             ' Opens Explorer with outlook.exe selected. This relies on GetFolders having filled
             ' txtFolderOutlook with a path that ends in a separator.
-            proc = Shell("explorer /select," & Form1.txtFolderOutlook.Text & "outlook.exe", AppWinStyle.NormalFocus)
+            Shell("explorer /select," & Form1.txtFolderOutlook.Text & "outlook.exe", AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("Error: Could not open the Outlook installation folder.", MsgBoxStyle.Critical, "Open Outlook installation folder")
         End Try

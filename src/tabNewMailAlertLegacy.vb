@@ -14,7 +14,7 @@ Module tabNewMailAlertLegacy
         TimeOnValueName = "TimeOn"
 
         Dim TimeOnValue As Integer
-        If Form1.nudNMARegsetting.Value > 2147483647 Then
+        If Form1.nudNMARegsetting.Value > Integer.MaxValue Then
             TimeOnValue = Form1.nudNMARegsetting.Value - 4294967296
         Else
             TimeOnValue = Form1.nudNMARegsetting.Value
@@ -164,7 +164,7 @@ Module tabNewMailAlertLegacy
     Public Sub SetTransparency()
         ' Maps percent transparent to opacity. 0% gives 255, 100% gives 5, and 20% gives 2.5 * 80
         ' + 5 = 205.
-        Dim temp As Integer = Int(CStr(2.5 * (100 - Form1.TrackBar1.Value) + 5))
+        Dim temp As Integer = Int(2.5 * (100 - Form1.TrackBar1.Value) + 5)
         Try
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Office\" + OutlookTools.Version + "\Common\DesktopAlerts", "Opacity", temp)
         Catch ex As Exception
