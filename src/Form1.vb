@@ -50,7 +50,7 @@ Public Class Form1
         If switch.Checked Then Label3.Text = switch.Text.TrimStart("/"c)
     End Sub
     Private Sub btnCopyCommandLine_Click(sender As Object, e As EventArgs) Handles btnCopyCommandLine.Click
-        CopyCmmandLineToClipboard()
+        CopyCommandLineToClipboard()
     End Sub
     Private Sub btnStartOutlook_Click(sender As Object, e As EventArgs) Handles btnStartOutlook.Click
         StartOutlookCommandLine(sender, e)

@@ -1,7 +1,7 @@
 Imports Microsoft.Win32
 Module tabStartupSwitches
 
-    Public Sub CopyCmmandLineToClipboard()
+    Public Sub CopyCommandLineToClipboard()
         Try
             'Check if only copy Outlook path or also a switch
             If Form1.RadioButton101.Checked Then 'only Outlook path
